@@ -28,7 +28,7 @@ Public Class CustomizeScreen
     'Function to remove an employee
     Private Sub EmployeeRemoveButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeRemoveButton1.Click
         Dim selectedItem As String = EmployeeListBox2.SelectedItem
-        Dim fn As String = "Data\" & selectedItem & ".txt"
+        Dim fn As String = "Data/" & selectedItem & ".txt"
         Try
             ' With nothing selected, SelectedItem is Nothing, which equals "" in a Visual Basic
             ' string comparison.
@@ -54,7 +54,7 @@ Public Class CustomizeScreen
 
         '--Setting the filename to a variable
         Dim fname As String
-        fname = "Data\" & employeeName & ".txt"
+        fname = "Data/" & employeeName & ".txt"
 
         'If filename already exists, display a message stating this
         If File.Exists(fname) Then

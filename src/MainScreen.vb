@@ -48,8 +48,8 @@ Partial Public Class MainScreen
         ' Get employee file list and add to listbox.
         For Each sFileName As String In Directory.GetFiles("Data")
             Dim dirinfo As New System.IO.FileInfo(sFileName)
-            ' FileInfo.Name drops the folder, so "Data\employee1.txt" is listed as "employee1".
-            ' The save and load handlers add "Data\" and ".txt" back to rebuild the path.
+            ' FileInfo.Name drops the folder, so "Data/employee1.txt" is listed as "employee1".
+            ' The save and load handlers add "Data/" and ".txt" back to rebuild the path.
             EmployeeListBox1.Items.Add(dirinfo.Name.Replace(".txt", ""))
         Next
 
@@ -71,11 +71,11 @@ Partial Public Class MainScreen
 
         ' The path is built the same way as in EmployeeListBox1_SelectedIndexChanged, so the list
         ' entry must equal the file name without ".txt".
-        Dim sFilename As String = "Data\" & EmployeeListBox1.SelectedItem & ".txt"
+        Dim sFilename As String = "Data/" & EmployeeListBox1.SelectedItem & ".txt"
         Dim sText As String = ResultTextBox1.Text
-        ' "Data\" & Nothing & ".txt" gives "Data\.txt", so this test passes only when an employee
+        ' "Data/" & Nothing & ".txt" gives "Data/.txt", so this test passes only when an employee
         ' is selected in the list.
-        If (sFilename <> "Data\" + ".txt") Then
+        If (sFilename <> "Data/" + ".txt") Then
             Try
                 ' WriteAllText replaces the whole file with the current text box contents, so the
                 ' saved note is exactly what is on screen, including any hand edits.
@@ -541,7 +541,7 @@ Partial Public Class MainScreen
     ' Check for data directory
     ' Only call during load of program.
     Public Sub CheckForDataDir()
-        ' Relative to the current directory, like every "Data\" path in this form.
+        ' Relative to the current directory, like every "Data/" path in this form.
         Dim dirExists As Boolean = Directory.Exists("Data")
         If dirExists = True Then
             ' Do nothing
@@ -581,7 +581,7 @@ Partial Public Class MainScreen
         DiseaseBox1.SelectedItem = Nothing
         DiseaseBox2.SelectedItem = Nothing
         DiseaseBox3.SelectedItem = Nothing
-        Dim oFilename As String = "Data\" & EmployeeListBox1.SelectedItem & ".txt"
+        Dim oFilename As String = "Data/" & EmployeeListBox1.SelectedItem & ".txt"
         Dim sLine As String = ""
         Try
             ' With no file for this employee the text box stays cleared, so the first disease
