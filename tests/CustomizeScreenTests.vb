@@ -1,0 +1,53 @@
+Public Class CustomizeScreenTests
+
+    Private Shared Function Customize() As CustomizeScreen
+        App.Forms.MainScreen.Show()
+        App.Forms.MainScreen.CustomizeToolStripMenuItem.PerformClick()
+        Return App.Forms.CustomizeScreen
+    End Function
+
+    Private Shared Function Listed(list As ListBox) As String()
+        Return list.Items.Cast(Of String)().OrderBy(Function(n) n).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub AddCreatesANewRecordOnly()
+        Run(Sub()
+                Dim screen As CustomizeScreen = Customize()
+                screen.EmployeeAddTextBox1.Text = "Carol"
+                Assert.Null(MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
+                Assert.True(File.Exists("Data/Carol.txt"))
+                Assert.Equal({"Alice", "Carol"}, Listed(screen.EmployeeListBox2))
+                screen.EmployeeAddTextBox1.Text = "Alice"
+                Assert.Equal("Employee record for Alice already exists.  Please enter in a new employee name.", MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
+                screen.EmployeeAddTextBox1.Text = ""
+                Assert.Equal("Please enter an employee name.", MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
+                Assert.Equal({"Data/Alice.txt", "Data/Carol.txt"}, Directory.GetFiles("Data").Select(Function(f) f.Replace("\", "/")).OrderBy(Function(f) f))
+            End Sub, "Alice", "")
+    End Sub
+
+    <Fact>
+    Public Sub RemoveDeletesTheSelectedRecord()
+        Run(Sub()
+                Dim screen As CustomizeScreen = Customize()
+                Assert.Equal("Please select an employee.", MessageOf(AddressOf screen.EmployeeRemoveButton1.PerformClick))
+                screen.EmployeeListBox2.SelectedItem = "Bob"
+                Assert.Equal("Record for Bob removed.", MessageOf(AddressOf screen.EmployeeRemoveButton1.PerformClick))
+                Assert.False(File.Exists("Data/Bob.txt"))
+                Assert.Equal({"Alice"}, Listed(screen.EmployeeListBox2))
+            End Sub, "Alice", "", "Bob", "")
+    End Sub
+
+    <Fact>
+    Public Sub ClosingCustomizeShowsTheMainScreenReloaded()
+        Run(Sub()
+                Dim screen As CustomizeScreen = Customize()
+                Assert.False(App.Forms.MainScreen.Visible)
+                Assert.True(screen.Visible)
+                File.WriteAllText("Data/Dave.txt", "")
+                screen.Close()
+                Assert.True(App.Forms.MainScreen.Visible)
+                Assert.Equal({"Alice", "Dave"}, Listed(App.Forms.MainScreen.EmployeeListBox1))
+            End Sub, "Alice", "")
+    End Sub
+End Class
