@@ -20,9 +20,13 @@ Public Class CustomizeScreenTests
                 Assert.Equal({"Alice", "Carol"}, Listed(screen.EmployeeListBox2))
                 screen.EmployeeAddTextBox1.Text = "Alice"
                 Assert.Equal("Employee record for Alice already exists.  Please enter in a new employee name.", MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
-                screen.EmployeeAddTextBox1.Text = ""
-                Assert.Equal("Please enter an employee name.", MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
-                Assert.Equal({"Data/Alice.txt", "Data/Carol.txt"}, Directory.GetFiles("Data").Select(Function(f) f.Replace("\", "/")).OrderBy(Function(f) f))
+                screen.EmployeeAddTextBox1.Text = "7th floor"
+                Assert.Null(MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
+                For Each name As String In {"", "0 Zed", "#1"}
+                    screen.EmployeeAddTextBox1.Text = name
+                    Assert.Equal("Please enter an employee name.", MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
+                Next
+                Assert.Equal({"Data/7th floor.txt", "Data/Alice.txt", "Data/Carol.txt"}, Directory.GetFiles("Data").Select(Function(f) f.Replace("\", "/")).OrderBy(Function(f) f))
             End Sub, "Alice", "")
     End Sub
 

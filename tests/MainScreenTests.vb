@@ -19,6 +19,8 @@ Public Class MainScreenTests
         Run(Sub()
                 App.Forms.MainScreen.Show()
                 Assert.Equal({"Alice", "Bob"}, App.Forms.MainScreen.EmployeeListBox1.Items.Cast(Of String)().OrderBy(Function(n) n))
+                Assert.Equal(Today, App.Forms.MainScreen.DateTimeExclude.Value.Date)
+                Assert.Equal(Today, App.Forms.MainScreen.DateTimeReturn.Value.Date)
             End Sub, "Alice", "", "Bob", "")
     End Sub
 
@@ -50,6 +52,8 @@ Public Class MainScreenTests
                 Assert.Equal(both, main.ResultTextBox1.Text)
                 main.DiseaseBox3.SelectedItem = "Diphtheria"
                 Assert.Null(main.DiseaseBox3.SelectedItem)
+                main.DiseaseBox1.SelectedItem = "Tuberculosis"
+                Assert.Null(main.DiseaseBox1.SelectedItem)
                 Assert.Equal(both, main.ResultTextBox1.Text)
             End Sub)
     End Sub
@@ -79,7 +83,10 @@ Public Class MainScreenTests
                 Dim main As MainScreen = App.Forms.MainScreen
                 main.Show()
                 Click("OK_Button" & button)
-                main.DiseaseBox2.SelectedItem = disease
+                ' Each box has its own copy of the rules: the first button is picked in box 1, the
+                ' second in box 3 and the third in box 2.
+                Dim box As ComboBox = {main.DiseaseBox1, main.DiseaseBox3, main.DiseaseBox2}(button - 1)
+                box.SelectedItem = disease
                 Assert.StartsWith(guidance, main.ResultTextBox1.Text)
             End Sub)
     End Sub

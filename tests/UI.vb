@@ -40,26 +40,32 @@ Public Module UI
             File.WriteAllText(Path.Combine(folder, "Data", notes(i) & ".txt"), notes(i + 1))
         Next
         If Host Is Nothing Then Host = StartHost()
-        Host.Invoke(Sub()
-                        Environment.CurrentDirectory = folder
-                        For Each form As PropertyInfo In App.Forms.GetType().GetProperties()
-                            If GetType(Form).IsAssignableFrom(form.PropertyType) Then form.SetValue(App.Forms, Nothing)
-                        Next
-                        Try
-                            steps()
-                        Finally
-                            Replies.Clear()
-                        End Try
-                    End Sub)
+        Dim ran As IAsyncResult = Host.BeginInvoke(
+            Sub()
+                Environment.CurrentDirectory = folder
+                For Each form As PropertyInfo In App.Forms.GetType().GetProperties()
+                    If GetType(Form).IsAssignableFrom(form.PropertyType) Then form.SetValue(App.Forms, Nothing)
+                Next
+                Try
+                    steps()
+                Finally
+                    Replies.Clear()
+                End Try
+            End Sub)
+        If Not ran.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("A form was left open.")
+        Host.EndInvoke(ran)
     End Sub
 
-    ''' <summary>Answers the next modal form that opens with reply, once it is up.</summary>
+    ''' <summary>
+    ''' Answers the next modal form that opens with reply, once it is up. A form already answered
+    ''' has its DialogResult set while it closes, and is not answered twice.
+    ''' </summary>
     Public Sub Answer(reply As Action(Of Form))
         Replies.Enqueue(reply)
     End Sub
 
     Private Sub AnswerOpenForm(sender As Object, e As EventArgs)
-        Dim open As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        Dim open As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None)
         If open IsNot Nothing AndAlso Replies.Count > 0 Then Replies.Dequeue()(open)
     End Sub
 
@@ -70,7 +76,8 @@ Public Module UI
 
     ''' <summary>
     ''' Runs act and gives the text of the message box that it shows, closed unanswered, or
-    ''' Nothing when it shows none; then drops the answers that act left unused. Mono's message box keeps its text in the field msgbox_text.
+    ''' Nothing when it shows none; then drops the answers that act left unused. Mono's message
+    ''' box keeps its text in the field msgbox_text.
     ''' </summary>
     Public Function MessageOf(act As Action) As String
         Dim text As String = Nothing
