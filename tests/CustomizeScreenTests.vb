@@ -1,8 +1,7 @@
 Public Class CustomizeScreenTests
 
     Private Shared Function Customize() As CustomizeScreen
-        App.Forms.MainScreen.Show()
-        App.Forms.MainScreen.CustomizeToolStripMenuItem.PerformClick()
+        ShownMainScreen().CustomizeToolStripMenuItem.PerformClick()
         Return App.Forms.CustomizeScreen
     End Function
 

@@ -17,18 +17,17 @@ Public Class MainScreenTests
         Assert.True(Directory.Exists(Path.Combine(folder, "Data")))
 
         Run(Sub()
-                App.Forms.MainScreen.Show()
-                Assert.Equal({"Alice", "Bob"}, App.Forms.MainScreen.EmployeeListBox1.Items.Cast(Of String)().OrderBy(Function(n) n))
-                Assert.Equal(Today, App.Forms.MainScreen.DateTimeExclude.Value.Date)
-                Assert.Equal(Today, App.Forms.MainScreen.DateTimeReturn.Value.Date)
+                Dim main As MainScreen = ShownMainScreen()
+                Assert.Equal({"Alice", "Bob"}, main.EmployeeListBox1.Items.Cast(Of String)().OrderBy(Function(n) n))
+                Assert.Equal(Today, main.DateTimeExclude.Value.Date)
+                Assert.Equal(Today, main.DateTimeReturn.Value.Date)
             End Sub, "Alice", "", "Bob", "")
     End Sub
 
     <Fact>
     Public Sub PickingAnEmployeeShowsTheNoteAndClearsTheDiseases()
         Run(Sub()
-                Dim main As MainScreen = App.Forms.MainScreen
-                main.Show()
+                Dim main As MainScreen = ShownMainScreen()
                 main.DiseaseBox1.SelectedItem = "Diphtheria"
                 main.DiseaseBox2.SelectedItem = "Tuberculosis"
                 main.EmployeeListBox1.SelectedItem = "Alice"
@@ -43,8 +42,7 @@ Public Class MainScreenTests
     <Fact>
     Public Sub FixedGuidanceIsAppendedAndARepeatedDiseaseTurnedAway()
         Run(Sub()
-                Dim main As MainScreen = App.Forms.MainScreen
-                main.Show()
+                Dim main As MainScreen = ShownMainScreen()
                 main.DiseaseBox1.SelectedItem = "Diphtheria"
                 main.DiseaseBox2.SelectedItem = "Tuberculosis"
                 Dim both As String = "Diphtheria - Exclude from duty until antimicrobial therapy completed and 2 cultures are obtained, apart from each other, within 24 hours or greater, and both are negative." & NL &
@@ -80,8 +78,7 @@ Public Class MainScreenTests
     <InlineData("Zoster", 3, "Zoster - Restrict from patient contact From 10th day")>
     Public Sub AFollowUpDialogChoosesTheGuidance(disease As String, button As Integer, guidance As String)
         Run(Sub()
-                Dim main As MainScreen = App.Forms.MainScreen
-                main.Show()
+                Dim main As MainScreen = ShownMainScreen()
                 Click("OK_Button" & button)
                 ' Each box has its own copy of the rules: the first button is picked in box 1, the
                 ' second in box 3 and the third in box 2.
@@ -94,8 +91,7 @@ Public Class MainScreenTests
     <Fact>
     Public Sub SaveWritesTheNoteOfTheSelectedEmployeeOnly()
         Run(Sub()
-                Dim main As MainScreen = App.Forms.MainScreen
-                main.Show()
+                Dim main As MainScreen = ShownMainScreen()
                 main.ResultTextBox1.Text = "Nobody's"
                 main.SaveButton1.PerformClick()
                 Assert.Equal({"Data/Alice.txt"}, Directory.GetFiles("Data").Select(Function(f) f.Replace("\", "/")))
@@ -115,8 +111,7 @@ Public Class MainScreenTests
     <Fact>
     Public Sub AboutShowsTheBuildFilesDetails()
         Run(Sub()
-                Dim main As MainScreen = App.Forms.MainScreen
-                main.Show()
+                Dim main As MainScreen = ShownMainScreen()
                 Dim shown As String = Nothing
                 Answer(Sub(box)
                            Dim about As AboutBox = CType(box, AboutBox)
@@ -132,8 +127,7 @@ Public Class MainScreenTests
     <Fact>
     Public Sub MenuItemsMarkedUnavailableSaySo()
         Run(Sub()
-                Dim main As MainScreen = App.Forms.MainScreen
-                main.Show()
+                Dim main As MainScreen = ShownMainScreen()
                 Answer(Sub(print) CType(print.AcceptButton, Button).PerformClick())
                 Assert.Equal("Feature currently unavailable.", MessageOf(AddressOf main.PrintToolStripMenuItem.PerformClick))
                 For Each item As ToolStripMenuItem In {main.PrintPreviewToolStripMenuItem, main.CutToolStripMenuItem, main.CopyToolStripMenuItem, main.PasteToolStripMenuItem,

@@ -56,6 +56,12 @@ Public Module UI
         Host.EndInvoke(ran)
     End Sub
 
+    ''' <summary>Shows the main screen, as the start does, and gives it.</summary>
+    Public Function ShownMainScreen() As MainScreen
+        App.Forms.MainScreen.Show()
+        Return App.Forms.MainScreen
+    End Function
+
     ''' <summary>
     ''' Answers the next modal form that opens with reply, once it is up. A form already answered
     ''' has its DialogResult set while it closes, and is not answered twice.
