@@ -5,10 +5,6 @@ Public Class CustomizeScreenTests
         Return App.Forms.CustomizeScreen
     End Function
 
-    Private Shared Function Listed(list As ListBox) As String()
-        Return list.Items.Cast(Of String)().OrderBy(Function(n) n).ToArray()
-    End Function
-
     <Fact>
     Public Sub AddCreatesANewRecordOnly()
         Run(Sub()
@@ -25,7 +21,7 @@ Public Class CustomizeScreenTests
                     screen.EmployeeAddTextBox1.Text = name
                     Assert.Equal("Please enter an employee name.", MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
                 Next
-                Assert.Equal({"Data/7th floor.txt", "Data/Alice.txt", "Data/Carol.txt"}, Directory.GetFiles("Data").Select(Function(f) f.Replace("\", "/")).OrderBy(Function(f) f))
+                Assert.Equal({"Data/7th floor.txt", "Data/Alice.txt", "Data/Carol.txt"}, DataFiles())
             End Sub, "Alice", "")
     End Sub
 

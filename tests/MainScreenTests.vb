@@ -18,7 +18,7 @@ Public Class MainScreenTests
 
         Run(Sub()
                 Dim main As MainScreen = ShownMainScreen()
-                Assert.Equal({"Alice", "Bob"}, main.EmployeeListBox1.Items.Cast(Of String)().OrderBy(Function(n) n))
+                Assert.Equal({"Alice", "Bob"}, Listed(main.EmployeeListBox1))
                 Assert.Equal(Today, main.DateTimeExclude.Value.Date)
                 Assert.Equal(Today, main.DateTimeReturn.Value.Date)
             End Sub, "Alice", "", "Bob", "")
@@ -94,7 +94,7 @@ Public Class MainScreenTests
                 Dim main As MainScreen = ShownMainScreen()
                 main.ResultTextBox1.Text = "Nobody's"
                 main.SaveButton1.PerformClick()
-                Assert.Equal({"Data/Alice.txt"}, Directory.GetFiles("Data").Select(Function(f) f.Replace("\", "/")))
+                Assert.Equal({"Data/Alice.txt"}, DataFiles())
                 main.EmployeeListBox1.SelectedItem = "Alice"
                 main.ResultTextBox1.Text = "By button"
                 main.SaveButton1.PerformClick()

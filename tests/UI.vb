@@ -60,6 +60,16 @@ Public Module UI
         Return App.Forms.MainScreen
     End Function
 
+    ''' <summary>The names a list shows, in order, as Mono lists a folder unsorted.</summary>
+    Public Function Listed(list As ListBox) As String()
+        Return list.Items.Cast(Of String)().OrderBy(Function(n) n).ToArray()
+    End Function
+
+    ''' <summary>The files in the working folder's Data/, in order, with "/" between the names.</summary>
+    Public Function DataFiles() As String()
+        Return Directory.GetFiles("Data").Select(Function(f) f.Replace("\", "/")).OrderBy(Function(f) f).ToArray()
+    End Function
+
     ''' <summary>
     ''' Answers the next modal form that opens with reply, once it is up. A form already answered
     ''' has its DialogResult set while it closes, and is not answered twice.
