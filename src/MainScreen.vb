@@ -81,6 +81,7 @@ Partial Public Class MainScreen
                 ' saved note is exactly what is on screen, including any hand edits.
                 File.WriteAllText(sFilename, sText)
             Catch ex As Exception
+                MsgBox("Note for " & EmployeeListBox1.SelectedItem & " could not be saved. " & ex.Message, MsgBoxStyle.Exclamation)
             End Try
         Else
         End If
@@ -598,6 +599,7 @@ Partial Public Class MainScreen
                 objReader.Close()
             End If
         Catch ex As Exception
+            MsgBox("Note for " & EmployeeListBox1.SelectedItem & " could not be read. " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub

@@ -105,6 +105,8 @@ Public Class MainScreenTests
                 main.EmployeeListBox1.SelectedItem = Nothing
                 main.EmployeeListBox1.SelectedItem = "Alice"
                 Assert.Equal("By menu" & NL, main.ResultTextBox1.Text)
+                Directory.Delete("Data", True)
+                Assert.StartsWith("Note for Alice could not be saved.", MessageOf(AddressOf main.SaveButton1.PerformClick))
             End Sub, "Alice", "")
     End Sub
 
