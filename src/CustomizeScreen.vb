@@ -42,7 +42,8 @@ Public Class CustomizeScreen
             End If
             ' The list is rebuilt from disk after every outcome, so it matches the folder.
             CustomizeScreen_Load()
-        Catch ex As Exception 'Might occur when file not found
+        Catch ex As Exception
+            MsgBox("Record for " & selectedItem & " could not be removed. " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -56,23 +57,29 @@ Public Class CustomizeScreen
         Dim fname As String
         fname = "Data/" & employeeName & ".txt"
 
-        'If filename already exists, display a message stating this
-        If File.Exists(fname) Then
-            MsgBox("Employee record for " & employeeName & " already exists.  Please enter in a new employee name.")
+        Try
+            'If filename already exists, display a message stating this
+            If File.Exists(fname) Then
+                MsgBox("Employee record for " & employeeName & " already exists.  Please enter in a new employee name.")
 
-            'Create the file and reload the list
-        ElseIf employeeName Like "[A-Z]*" Then
-            ' Option Compare Text makes Like ignore case, so "[A-Z]*" also accepts a lower-case
-            ' first letter. Names starting with 0 or a symbol get no file.
-            Dim myFile4 As FileStream = File.Create(fname)
-            myFile4.Close()
-            CustomizeScreen_Load()
+                'Create the file and reload the list
+            ElseIf employeeName Like "[A-Z]*" Then
+                ' Option Compare Text makes Like ignore case, so "[A-Z]*" also accepts a lower-case
+                ' first letter. Names starting with 0 or a symbol get no file.
+                Dim myFile4 As FileStream = File.Create(fname)
+                myFile4.Close()
+                CustomizeScreen_Load()
 
-        ElseIf employeeName Like "[1-9]*" Then
-            Dim myFile4 As FileStream = File.Create(fname)
-            myFile4.Close()
-            CustomizeScreen_Load()
-        End If
+            ElseIf employeeName Like "[1-9]*" Then
+                Dim myFile4 As FileStream = File.Create(fname)
+                myFile4.Close()
+                CustomizeScreen_Load()
+            End If
+        Catch ex As Exception
+            ' A name the file system refuses, such as one holding "/", gets no file and is not listed.
+            MsgBox("Employee record for " & employeeName & " could not be created. " & ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
 
         ' After a file is created, the reload already lists the name, so it is not added twice.
         If EmployeeListBox2.FindStringExact(employeeName) <> ListBox.NoMatches Then Exit Sub

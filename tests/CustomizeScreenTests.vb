@@ -21,7 +21,10 @@ Public Class CustomizeScreenTests
                     screen.EmployeeAddTextBox1.Text = name
                     Assert.Equal("Please enter an employee name.", MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
                 Next
+                screen.EmployeeAddTextBox1.Text = "Smith/Jones"
+                Assert.StartsWith("Employee record for Smith/Jones could not be created.", MessageOf(AddressOf screen.EmployeeAddButton1.PerformClick))
                 Assert.Equal({"Data/7th floor.txt", "Data/Alice.txt", "Data/Carol.txt"}, DataFiles())
+                Assert.Equal({"7th floor", "Alice", "Carol"}, Listed(screen.EmployeeListBox2))
             End Sub, "Alice", "")
     End Sub
 
