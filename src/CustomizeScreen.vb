@@ -14,14 +14,14 @@ Public Class CustomizeScreen
 
     Sub CustomizeScreen_Load() Handles MyBase.Load
         EmployeeListBox2.Items.Clear()
-        ' The relative path resolves against the current working directory. Every file in it is
-        ' listed, with ".txt" stripped from the shown name.
-        Dim strFiles() As String = Directory.GetFiles("Data")
+        ' The relative path resolves against the current working directory. Every ".txt" file in it
+        ' is listed, with the extension dropped from the shown name.
+        Dim strFiles() As String = Directory.GetFiles("Data", "*.txt")
         Dim strFile As String
         For Each strFile In strFiles
             Dim fi As System.IO.FileInfo
             fi = New FileInfo(strFile)
-            EmployeeListBox2.Items.Add(fi.Name.Replace(".txt", ""))
+            EmployeeListBox2.Items.Add(Path.GetFileNameWithoutExtension(fi.Name))
         Next strFile
     End Sub
 

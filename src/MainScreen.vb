@@ -46,11 +46,11 @@ Partial Public Class MainScreen
         ' process.
         CheckForDataDir()
         ' Get employee file list and add to listbox.
-        For Each sFileName As String In Directory.GetFiles("Data")
+        For Each sFileName As String In Directory.GetFiles("Data", "*.txt")
             Dim dirinfo As New System.IO.FileInfo(sFileName)
             ' FileInfo.Name drops the folder, so "Data/employee1.txt" is listed as "employee1".
             ' The save and load handlers add "Data/" and ".txt" back to rebuild the path.
-            EmployeeListBox1.Items.Add(dirinfo.Name.Replace(".txt", ""))
+            EmployeeListBox1.Items.Add(Path.GetFileNameWithoutExtension(dirinfo.Name))
         Next
 
     End Sub
