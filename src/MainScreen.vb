@@ -22,7 +22,7 @@ Partial Public Class MainScreen
     Private HerpesSimplexText As String
     Private HumanImmVirusText As String
     Private MeaslesText As String
-    Private MemingococcalText As String
+    Private MeningococcalText As String
     Private MumpsText As String
     Private PediculosisText As String
     Private PertussisText As String
@@ -103,7 +103,7 @@ Partial Public Class MainScreen
         EnteroviralText = "Enteroviral infections - Restrict from care of infants, neonates, and immunocompromised patients and their environments until symptoms resolve."
         HepatitisAText = "Hepatitis A - Restrict from patient contact, contact with patient’s environment and food handling until 7 days after onset of jaundice."
         HumanImmVirusText = "Human immunodeficiency virus - Do not perform exposure-prone invasive procedures until counsel from an expert review panel has been sought; panel should review and recommend procedures the worker can perform, taking into account specific procedure as well as skill and technique of the worker; standard precautions should always be observed; refer to state regulations."
-        MemingococcalText = "Meningococcal infections - Exclude from duty until 24 hours after start of effective therapy."
+        MeningococcalText = "Meningococcal infections - Exclude from duty until 24 hours after start of effective therapy."
         PediculosisText = "Pediculosis - Restrict from patient contact until treated and observed to be free of adult and immature lice."
         StreptococcalText = "Streptococcal infection, group(A) - Restrict from patient care, contact with patient’s environment, or food handling until 24 hours after adequate treatment started."
         TuberculosisText = "Tuberculosis - Exclude from duty until proved noninfectious."
@@ -152,9 +152,9 @@ Partial Public Class MainScreen
             MeaslesDisease() ' Call MeaslesDisease Sub to display new form.
             ResultTextBox1.AppendText(vbNewLine + MeaslesText + (vbNewLine))
         ElseIf Disease1 = "Meningococcal infections" And ResultTextBox1.Text = "" Then
-            ResultTextBox1.AppendText(MemingococcalText + (vbNewLine))
+            ResultTextBox1.AppendText(MeningococcalText + (vbNewLine))
         ElseIf Disease1 = "Meningococcal infections" Then
-            ResultTextBox1.AppendText(vbNewLine + MemingococcalText + (vbNewLine))
+            ResultTextBox1.AppendText(vbNewLine + MeningococcalText + (vbNewLine))
         ElseIf Disease1 = "Mumps" And ResultTextBox1.Text = "" Then
             MumpsDisease()
             ResultTextBox1.AppendText(MumpsText + (vbNewLine))
@@ -219,7 +219,7 @@ Partial Public Class MainScreen
         EnteroviralText = "Enteroviral infections - Restrict from care of infants, neonates, and immunocompromised patients and their environments until symptoms resolve."
         HepatitisAText = "Hepatitis A - Restrict from patient contact, contact with patient’s environment and food handling until 7 days after onset of jaundice."
         HumanImmVirusText = "Human immunodeficiency virus - Do not perform exposure-prone invasive procedures until counsel from an expert review panel has been sought; panel should review and recommend procedures the worker can perform, taking into account specific procedure as well as skill and technique of the worker; standard precautions should always be observed; refer to state regulations."
-        MemingococcalText = "Meningococcal infections - Exclude from duty until 24 hours after start of effective therapy."
+        MeningococcalText = "Meningococcal infections - Exclude from duty until 24 hours after start of effective therapy."
         PediculosisText = "Pediculosis - Restrict from patient contact until treated and observed to be free of adult and immature lice."
         StreptococcalText = "Streptococcal infection, group(A) - Restrict from patient care, contact with patient’s environment, or food handling until 24 hours after adequate treatment started."
         TuberculosisText = "Tuberculosis - Exclude from duty until proved noninfectious."
@@ -263,9 +263,9 @@ Partial Public Class MainScreen
             MeaslesDisease() ' Call MeaslesDisease Sub to display new form.
             ResultTextBox1.AppendText(vbNewLine + MeaslesText + (vbNewLine))
         ElseIf Disease2 = "Meningococcal infections" And ResultTextBox1.Text = "" Then
-            ResultTextBox1.AppendText(MemingococcalText + (vbNewLine))
+            ResultTextBox1.AppendText(MeningococcalText + (vbNewLine))
         ElseIf Disease2 = "Meningococcal infections" Then
-            ResultTextBox1.AppendText(vbNewLine + MemingococcalText + (vbNewLine))
+            ResultTextBox1.AppendText(vbNewLine + MeningococcalText + (vbNewLine))
         ElseIf Disease2 = "Mumps" And ResultTextBox1.Text = "" Then
             MumpsDisease()
             ResultTextBox1.AppendText(MumpsText + (vbNewLine))
@@ -330,7 +330,7 @@ Partial Public Class MainScreen
         EnteroviralText = "Enteroviral infections - Restrict from care of infants, neonates, and immunocompromised patients and their environments until symptoms resolve."
         HepatitisAText = "Hepatitis A - Restrict from patient contact, contact with patient’s environment and food handling until 7 days after onset of jaundice."
         HumanImmVirusText = "Human immunodeficiency virus - Do not perform exposure-prone invasive procedures until counsel from an expert review panel has been sought; panel should review and recommend procedures the worker can perform, taking into account specific procedure as well as skill and technique of the worker; standard precautions should always be observed; refer to state regulations."
-        MemingococcalText = "Meningococcal infections - Exclude from duty until 24 hours after start of effective therapy."
+        MeningococcalText = "Meningococcal infections - Exclude from duty until 24 hours after start of effective therapy."
         PediculosisText = "Pediculosis - Restrict from patient contact until treated and observed to be free of adult and immature lice."
         StreptococcalText = "Streptococcal infection, group(A) - Restrict from patient care, contact with patient’s environment, or food handling until 24 hours after adequate treatment started."
         TuberculosisText = "Tuberculosis - Exclude from duty until proved noninfectious."
@@ -374,9 +374,9 @@ Partial Public Class MainScreen
             MeaslesDisease() ' Call MeaslesDisease Sub to display new form.
             ResultTextBox1.AppendText(vbNewLine + MeaslesText + (vbNewLine))
         ElseIf Disease3 = "Meningococcal infections" And ResultTextBox1.Text = "" Then
-            ResultTextBox1.AppendText(MemingococcalText + (vbNewLine))
+            ResultTextBox1.AppendText(MeningococcalText + (vbNewLine))
         ElseIf Disease3 = "Meningococcal infections" Then
-            ResultTextBox1.AppendText(vbNewLine + MemingococcalText + (vbNewLine))
+            ResultTextBox1.AppendText(vbNewLine + MeningococcalText + (vbNewLine))
         ElseIf Disease3 = "Mumps" And ResultTextBox1.Text = "" Then
             MumpsDisease()
             ResultTextBox1.AppendText(MumpsText + (vbNewLine))
