@@ -715,9 +715,9 @@ Partial Public Class MainScreen
         AboutBox.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, _
-                                         ByVal e As System.EventArgs) _
-                                         Handles ToolStripMenuItem1.Click
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, _
+                                            ByVal e As System.EventArgs) _
+                                            Handles SaveToolStripMenuItem.Click
         ' Save from the File menu runs the same code as the Save button.
         SaveButton1_Click()
     End Sub

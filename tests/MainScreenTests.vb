@@ -100,7 +100,7 @@ Public Class MainScreenTests
                 main.SaveButton1.PerformClick()
                 Assert.Equal("By button", File.ReadAllText("Data/Alice.txt"))
                 main.ResultTextBox1.Text = "By menu"
-                main.ToolStripMenuItem1.PerformClick()
+                main.SaveToolStripMenuItem.PerformClick()
                 Assert.Equal("By menu", File.ReadAllText("Data/Alice.txt"))
                 main.EmployeeListBox1.SelectedItem = Nothing
                 main.EmployeeListBox1.SelectedItem = "Alice"
