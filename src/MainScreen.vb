@@ -665,9 +665,9 @@ Partial Public Class MainScreen
         End If
 
     End Sub
-    Private Sub PrintDocument1ResultText1_PrintPage(ByVal sender As System.Object, _
-                                                    ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
-                                                    Handles PrintDocumentResultText1.PrintPage
+    Private Sub PrintDocumentResultText1_PrintPage(ByVal sender As System.Object, _
+                                                   ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
+                                                   Handles PrintDocumentResultText1.PrintPage
 
     End Sub
 
