@@ -19,9 +19,7 @@ Public Class CustomizeScreen
         Dim strFiles() As String = Directory.GetFiles("Data", "*.txt")
         Dim strFile As String
         For Each strFile In strFiles
-            Dim fi As System.IO.FileInfo
-            fi = New FileInfo(strFile)
-            EmployeeListBox2.Items.Add(Path.GetFileNameWithoutExtension(fi.Name))
+            EmployeeListBox2.Items.Add(Path.GetFileNameWithoutExtension(strFile))
         Next strFile
     End Sub
 

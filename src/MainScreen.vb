@@ -47,10 +47,9 @@ Partial Public Class MainScreen
         CheckForDataDir()
         ' Get employee file list and add to listbox.
         For Each sFileName As String In Directory.GetFiles("Data", "*.txt")
-            Dim dirinfo As New System.IO.FileInfo(sFileName)
-            ' FileInfo.Name drops the folder, so "Data/employee1.txt" is listed as "employee1".
+            ' The folder and extension are dropped, so "Data/employee1.txt" is listed as "employee1".
             ' The save and load handlers add "Data/" and ".txt" back to rebuild the path.
-            EmployeeListBox1.Items.Add(Path.GetFileNameWithoutExtension(dirinfo.Name))
+            EmployeeListBox1.Items.Add(Path.GetFileNameWithoutExtension(sFileName))
         Next
 
     End Sub
