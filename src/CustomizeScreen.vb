@@ -64,13 +64,11 @@ Public Class CustomizeScreen
             ElseIf employeeName Like "[A-Z]*" Then
                 ' Option Compare Text makes Like ignore case, so "[A-Z]*" also accepts a lower-case
                 ' first letter. Names starting with 0 or a symbol get no file.
-                Dim myFile4 As FileStream = File.Create(fname)
-                myFile4.Close()
+                File.Create(fname).Close()
                 CustomizeScreen_Load()
 
             ElseIf employeeName Like "[1-9]*" Then
-                Dim myFile4 As FileStream = File.Create(fname)
-                myFile4.Close()
+                File.Create(fname).Close()
                 CustomizeScreen_Load()
             End If
         Catch ex As Exception
